@@ -16,7 +16,7 @@ Public Class Main
     ''' Folder holding the copied slot pictures as "1.ico" to "10.ico". Main_Load creates it before
     ''' anything reads or copies into it.
     ''' </summary>
-    Dim PF As String = Environment.GetEnvironmentVariable("windir") & "\WTIC\"
+    Dim PF As String = Path.Combine(Environment.GetEnvironmentVariable("windir"), "WTIC") & Path.DirectorySeparatorChar
     ''' <summary>
     ''' True lets FormClosing end the program and remove the slot icons. False turns a close into a
     ''' hide back to the tray.
