@@ -207,8 +207,9 @@ Public Class Main
     ''' </summary>
     Private Sub Main_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         If Closer Then
-            ' The slot icons are disposed so they leave the notification area when the program
-            ' ends.
+            ' The slot icons and tbMain are disposed so they leave the notification area when the
+            ' program ends.
+            tbMain.Dispose()
             tb1.Dispose()
             tb2.Dispose()
             tb3.Dispose()
