@@ -176,10 +176,15 @@ Public Class Main
         End If
     End Sub
     ''' <summary>
-    ''' Shared by two menu items, so it must not depend on which item sent it.
+    ''' Shared by two menu items and lllDev, so it must not depend on which one sent it. Mono does
+    ''' not hand an address on to the system's opener by itself, so there it goes to xdg-open.
     ''' </summary>
     Public Sub iDev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Process.Start("http://www.lantevan.example/")
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", "http://www.lantevan.example/")
+        Else
+            Process.Start("http://www.lantevan.example/")
+        End If
     End Sub
     Public Sub iExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Me.Close()
@@ -258,7 +263,7 @@ Public Class Main
         End If
     End Sub
     Private Sub lllDev_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lllDev.LinkClicked
-        Process.Start("http://www.lantevan.example/")
+        iDev_Click(sender, e)
     End Sub
     ''' <summary>
     ''' Closer is forced to True so this button always ends the program.
