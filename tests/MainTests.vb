@@ -34,12 +34,12 @@ Public Class MainTests
                 End Using
             Next
         End Using
-        Registry.CurrentUser.DeleteSubKeyTree(Slots, False)
+        ClearSlots()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         started.ForEach(Sub(m) m.Dispose())
-        Registry.CurrentUser.DeleteSubKeyTree(Slots, False)
+        ClearSlots()
         For Each kv In savedSlots
             Using slot = Registry.CurrentUser.CreateSubKey(Slots & "\" & kv.Key.Split("\"c)(0))
                 slot.SetValue(kv.Key.Split("\"c)(1), kv.Value)
@@ -51,6 +51,19 @@ Public Class MainTests
             run.Flush()
         End Using
         Directory.Delete(windir, True)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the slots key by key: Mono keeps each key's values in memory until they are saved,
+    ''' and a key left under a deleted tree would be saved again.
+    ''' </summary>
+    Private Shared Sub ClearSlots()
+        Using key = Registry.CurrentUser.OpenSubKey(Slots)
+            For Each n In If(key?.GetSubKeyNames(), {})
+                Registry.CurrentUser.DeleteSubKey(Slots & "\" & n)
+            Next
+        End Using
+        Registry.CurrentUser.DeleteSubKey(Slots, False)
     End Sub
 
     Private Shared Function SlotKey(n As Integer) As String
