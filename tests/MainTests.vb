@@ -3,7 +3,8 @@ Imports Microsoft.VisualBasic.ApplicationServices
 
 ''' <summary>
 ''' One test a job of ../shared/JOBS.md, through Main as the program joins it. Each test starts
-''' with no saved slot, its own windir, and leaves the registry as it found it.
+''' with no saved slot, its own windir, and leaves the registry as it found it. The picture to
+''' choose lies beside windir, so that the file dialog's last folder outlives the test.
 ''' </summary>
 Public Class MainTests
     Implements IDisposable
@@ -12,7 +13,7 @@ Public Class MainTests
     Const RunPath As String = "Software\Microsoft\Windows\CurrentVersion\Run"
     Const Url As String = "http://www.lantevan.example/"
     ReadOnly windir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-    ReadOnly red As String = Path.Combine(windir, "red.ico")
+    ReadOnly red As String = windir & ".ico"
     ReadOnly savedSlots As New Dictionary(Of String, Object)
     ReadOnly savedRun As Object = Registry.LocalMachine.OpenSubKey(RunPath)?.GetValue("WTIC")
     ReadOnly started As New List(Of Main)
@@ -51,6 +52,7 @@ Public Class MainTests
             run.Flush()
         End Using
         Directory.Delete(windir, True)
+        File.Delete(red)
     End Sub
 
     ''' <summary>
@@ -176,7 +178,7 @@ Public Class MainTests
         For n = 1 To 10
             Dim pb = CType(m.Controls("pb" & n), PictureBox)
             Answer("Select the icon:", Sub(f)
-                                           For Each typed In {windir, red}
+                                           For Each typed In {Path.GetTempPath(), red}
                                                f.ActiveControl.Text = typed
                                                f.AcceptButton.PerformClick()
                                            Next
