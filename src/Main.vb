@@ -47,124 +47,145 @@ Public Class Main
         ' and without N.ico the tray icon keeps whatever icon it already had.
         If GetKey(1, "Tooltip") <> "" Or GetKey(1, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "1.ico") Then
-                pb1.ImageLocation = PF & "1.ico"
+                pb1.Load(PF & "1.ico")
                 ' NotifyIcon needs an Icon, so the file is loaded as a bitmap and turned into an
-                ' icon handle.
-                tb1.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "1.ico")).GetHicon())
+                ' icon handle, then let go so that a newly chosen picture can be copied over it.
+                Using ico As Image = Image.FromFile(PF & "1.ico"), bmp As New Bitmap(ico)
+                    tb1.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             ' Assigning these boxes raises their TextChanged handlers, which write the same value
             ' straight back to the registry.
             tbTooltip1.Text = GetKey(1, "Tooltip")
             tbAction1.Text = GetKey(1, "Action")
-            tb1.Text = tbTooltip1.Text
+            ' A tray icon's tooltip holds at most 63 characters.
+            tb1.Text = Strings.Left(tbTooltip1.Text, 63)
             tb1.Visible = True
         Else
             tb1.Visible = False
         End If
         If GetKey(2, "Tooltip") <> "" Or GetKey(2, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "2.ico") Then
-                pb2.ImageLocation = PF & "2.ico"
-                tb2.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "2.ico")).GetHicon())
+                pb2.Load(PF & "2.ico")
+                Using ico As Image = Image.FromFile(PF & "2.ico"), bmp As New Bitmap(ico)
+                    tb2.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip2.Text = GetKey(2, "Tooltip")
             tbAction2.Text = GetKey(2, "Action")
-            tb2.Text = tbTooltip2.Text
+            tb2.Text = Strings.Left(tbTooltip2.Text, 63)
             tb2.Visible = True
         Else
             tb2.Visible = False
         End If
         If GetKey(3, "Tooltip") <> "" Or GetKey(3, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "3.ico") Then
-                pb3.ImageLocation = PF & "3.ico"
-                tb3.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "3.ico")).GetHicon())
+                pb3.Load(PF & "3.ico")
+                Using ico As Image = Image.FromFile(PF & "3.ico"), bmp As New Bitmap(ico)
+                    tb3.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip3.Text = GetKey(3, "Tooltip")
             tbAction3.Text = GetKey(3, "Action")
-            tb3.Text = tbTooltip3.Text
+            tb3.Text = Strings.Left(tbTooltip3.Text, 63)
             tb3.Visible = True
         Else
             tb3.Visible = False
         End If
         If GetKey(4, "Tooltip") <> "" Or GetKey(4, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "4.ico") Then
-                pb4.ImageLocation = PF & "4.ico"
-                tb4.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "4.ico")).GetHicon())
+                pb4.Load(PF & "4.ico")
+                Using ico As Image = Image.FromFile(PF & "4.ico"), bmp As New Bitmap(ico)
+                    tb4.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip4.Text = GetKey(4, "Tooltip")
             tbAction4.Text = GetKey(4, "Action")
-            tb4.Text = tbTooltip4.Text
+            tb4.Text = Strings.Left(tbTooltip4.Text, 63)
             tb4.Visible = True
         Else
             tb4.Visible = False
         End If
         If GetKey(5, "Tooltip") <> "" Or GetKey(5, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "5.ico") Then
-                pb5.ImageLocation = PF & "5.ico"
-                tb5.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "5.ico")).GetHicon())
+                pb5.Load(PF & "5.ico")
+                Using ico As Image = Image.FromFile(PF & "5.ico"), bmp As New Bitmap(ico)
+                    tb5.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip5.Text = GetKey(5, "Tooltip")
             tbAction5.Text = GetKey(5, "Action")
-            tb5.Text = tbTooltip5.Text
+            tb5.Text = Strings.Left(tbTooltip5.Text, 63)
             tb5.Visible = True
         Else
             tb5.Visible = False
         End If
         If GetKey(6, "Tooltip") <> "" Or GetKey(6, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "6.ico") Then
-                pb6.ImageLocation = PF & "6.ico"
-                tb6.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "6.ico")).GetHicon())
+                pb6.Load(PF & "6.ico")
+                Using ico As Image = Image.FromFile(PF & "6.ico"), bmp As New Bitmap(ico)
+                    tb6.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip6.Text = GetKey(6, "Tooltip")
             tbAction6.Text = GetKey(6, "Action")
-            tb6.Text = tbTooltip6.Text
+            tb6.Text = Strings.Left(tbTooltip6.Text, 63)
             tb6.Visible = True
         Else
             tb6.Visible = False
         End If
         If GetKey(7, "Tooltip") <> "" Or GetKey(7, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "7.ico") Then
-                pb7.ImageLocation = PF & "7.ico"
-                tb7.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "7.ico")).GetHicon())
+                pb7.Load(PF & "7.ico")
+                Using ico As Image = Image.FromFile(PF & "7.ico"), bmp As New Bitmap(ico)
+                    tb7.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip7.Text = GetKey(7, "Tooltip")
             tbAction7.Text = GetKey(7, "Action")
-            tb7.Text = tbTooltip7.Text
+            tb7.Text = Strings.Left(tbTooltip7.Text, 63)
             tb7.Visible = True
         Else
             tb7.Visible = False
         End If
         If GetKey(8, "Tooltip") <> "" Or GetKey(8, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "8.ico") Then
-                pb8.ImageLocation = PF & "8.ico"
-                tb8.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "8.ico")).GetHicon())
+                pb8.Load(PF & "8.ico")
+                Using ico As Image = Image.FromFile(PF & "8.ico"), bmp As New Bitmap(ico)
+                    tb8.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip8.Text = GetKey(8, "Tooltip")
             tbAction8.Text = GetKey(8, "Action")
-            tb8.Text = tbTooltip8.Text
+            tb8.Text = Strings.Left(tbTooltip8.Text, 63)
             tb8.Visible = True
         Else
             tb8.Visible = False
         End If
         If GetKey(9, "Tooltip") <> "" Or GetKey(9, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "9.ico") Then
-                pb9.ImageLocation = PF & "9.ico"
-                tb9.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "9.ico")).GetHicon())
+                pb9.Load(PF & "9.ico")
+                Using ico As Image = Image.FromFile(PF & "9.ico"), bmp As New Bitmap(ico)
+                    tb9.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip9.Text = GetKey(9, "Tooltip")
             tbAction9.Text = GetKey(9, "Action")
-            tb9.Text = tbTooltip9.Text
+            tb9.Text = Strings.Left(tbTooltip9.Text, 63)
             tb9.Visible = True
         Else
             tb9.Visible = False
         End If
         If GetKey(10, "Tooltip") <> "" Or GetKey(10, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "10.ico") Then
-                pb10.ImageLocation = PF & "10.ico"
-                tb10.Icon = Icon.FromHandle(New Bitmap(Image.FromFile(PF & "10.ico")).GetHicon())
+                pb10.Load(PF & "10.ico")
+                Using ico As Image = Image.FromFile(PF & "10.ico"), bmp As New Bitmap(ico)
+                    tb10.Icon = Icon.FromHandle(bmp.GetHicon())
+                End Using
             End If
             tbTooltip10.Text = GetKey(10, "Tooltip")
             tbAction10.Text = GetKey(10, "Action")
-            tb10.Text = tbTooltip10.Text
+            tb10.Text = Strings.Left(tbTooltip10.Text, 63)
             tb10.Visible = True
         Else
             tb10.Visible = False

@@ -216,6 +216,11 @@ Public Class MainTests
         Assert.False(m.Visible)
         Assert.False(m.IsDisposed)
         Assert.True(m.tbMain.Visible)
+
+        LeftClick(m)
+        m.Controls("tbTooltip1").Text = New String("x"c, 70)
+        m.bHide.PerformClick()
+        Assert.Equal(New String("x"c, 63), m.tb1.Text)
     End Sub
 
     <Fact>
