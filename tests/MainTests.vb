@@ -156,7 +156,7 @@ Public Class MainTests
             Assert.Equal("act " & n, m.Controls("tbAction" & n).Text)
             Dim pb = CType(m.Controls("pb" & n), PictureBox)
             Assert.Equal(Path.Combine(pf, n & ".ico"), pb.ImageLocation)
-            Assert.True(WaitFor(Function() IsRed(pb.Image)), "pb" & n & " shows " & pb.ImageLocation)
+            Assert.True(IsRed(pb.Image), "pb" & n & " shows " & pb.ImageLocation)
         Next
     End Sub
 
