@@ -1,4 +1,3 @@
-Imports System.Drawing.Imaging
 Imports System.IO
 ''' <summary>
 ''' Settings editor that normally lives only as the tbMain tray icon. Each of the ten slots N pairs
@@ -213,7 +212,7 @@ Public Class Main
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The window is 569 by 408 and sits 6 and 7 pixels in from the bottom-right of the working
         ' area. On a 1920 by 1040 area it lands at (1345, 625) and ends at (1914, 1033).
-        Size = New Point(569, 408)
+        Size = New Size(569, 408)
         Location = New Point(My.Computer.Screen.WorkingArea.Width - 575, My.Computer.Screen.WorkingArea.Height - 415)
         ' The program starts in the tray only. The designer also sets Minimized and hides it from
         ' the taskbar.
@@ -529,5 +528,3 @@ Public Class Main
         End Try
     End Sub
 End Class
-'End of Class
-'End of Namespace
