@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
 ''' <summary>
-''' One test a job of ../shared/JOBS.md, through Main as the program joins it. Each test starts
+''' One test a job of the program, through Main as the program joins it. Each test starts
 ''' with no saved slot, its own windir, and leaves the registry as it found it. The picture to
 ''' choose lies beside windir, so that the file dialog's last folder outlives the test.
 ''' </summary>
@@ -123,7 +123,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J1_StartPutsTbMainWithItsMenuAndEverySavedSlotInTheTray()
+    Public Sub StartPutsTbMainWithItsMenuAndEverySavedSlotInTheTray()
         Registry.SetValue(SlotKey(3), "Tooltip", "three")
         Dim app As New Global.WTIC.My.MyApplication()
         app.GetType().GetMethod("OnCreateMainForm", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, Nothing)
@@ -135,7 +135,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J2_LeftClickOpensTheEditorWithEverySavedSlotAndRightClickDoesNot()
+    Public Sub LeftClickOpensTheEditorWithEverySavedSlotAndRightClickDoesNot()
         Dim pf = Path.Combine(windir, "WTIC")
         Directory.CreateDirectory(pf)
         For n = 1 To 10
@@ -161,7 +161,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J3_TextTypedIntoASlotIsStoredAtOnce()
+    Public Sub TextTypedIntoASlotIsStoredAtOnce()
         Dim m = Start()
         For n = 1 To 10
             m.Controls("tbTooltip" & n).Text = "tip " & n
@@ -172,7 +172,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J4_AChosenPictureIsPreviewedCopiedToPFAndTakenByTheTrayIcon()
+    Public Sub AChosenPictureIsPreviewedCopiedToPFAndTakenByTheTrayIcon()
         Dim m = Start()
         LeftClick(m)
         For n = 1 To 10
@@ -197,7 +197,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J5_HideShowsSlotsWithATooltipOrAnActionAndDropsEmptiedOnes()
+    Public Sub HideShowsSlotsWithATooltipOrAnActionAndDropsEmptiedOnes()
         For n = 1 To 10
             Registry.SetValue(SlotKey(n), "Tooltip", "old " & n)
         Next
@@ -224,7 +224,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J6_AClickOnASlotRunsItsActionAndAMissingProgramOnlyGivesAnError()
+    Public Sub AClickOnASlotRunsItsActionAndAMissingProgramOnlyGivesAnError()
         For n = 1 To 10
             Registry.SetValue(SlotKey(n), "Action", "touch " & Path.Combine(windir, "ran" & n))
         Next
@@ -244,7 +244,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J7_StartUpBoxWritesAndRemovesTheRunValueAndOpensTickedOnlyForThisProgram()
+    Public Sub StartUpBoxWritesAndRemovesTheRunValueAndOpensTickedOnlyForThisProgram()
         Dim store = Path.Combine(If(Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH"), "/etc/mono/registry"), "LocalMachine", RunPath.ToLower().Replace("\", "/"), "values.xml")
         Dim stored = Function() File.Exists(store) AndAlso File.ReadAllText(store).Contains("<value name=""WTIC""")
         Dim m = Start()
@@ -261,7 +261,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J8_DeveloperLinksHandTheAddressToTheWebOpener()
+    Public Sub DeveloperLinksHandTheAddressToTheWebOpener()
         Dim log = Path.Combine(Path.GetTempPath(), "xdg-open.log")
         Dim opened = Function() If(File.Exists(log), File.ReadAllLines(log).Count(Function(l) l = Url), 0)
         Dim before = opened()
@@ -273,7 +273,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J9_ExitAndCloseEndTheProgramWithEveryTrayIconGoneButAnOpenEditorOnlyHides()
+    Public Sub ExitAndCloseEndTheProgramWithEveryTrayIconGoneButAnOpenEditorOnlyHides()
         Dim quits = Sub(m As Main, quit As Action)
                         Dim gone = 0, goneAtClose = -1
                         For Each icon In Tray(m)
@@ -297,7 +297,7 @@ Public Class MainTests
     End Sub
 
     <Fact>
-    Public Sub J10_ANewStartShowsWhatAnEarlierOneStored()
+    Public Sub ANewStartShowsWhatAnEarlierOneStored()
         Dim first = Start()
         LeftClick(first)
         first.Controls("tbTooltip5").Text = "kept"
