@@ -47,9 +47,10 @@ Public Class Main
         If GetKey(1, "Tooltip") <> "" Or GetKey(1, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "1.ico") Then
                 pb1.Load(PF & "1.ico")
-                ' NotifyIcon needs an Icon, so the file is loaded as a bitmap and turned into an
-                ' icon handle, then let go so that a newly chosen picture can be copied over it.
-                Using ico As Image = Image.FromFile(PF & "1.ico"), bmp As New Bitmap(ico)
+                ' NotifyIcon needs an Icon, so the preview is copied to a bitmap and turned into an
+                ' icon handle. Load has read the file and let it go, so a newly chosen picture can
+                ' be copied over it.
+                Using bmp As New Bitmap(pb1.Image)
                     tb1.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -66,7 +67,7 @@ Public Class Main
         If GetKey(2, "Tooltip") <> "" Or GetKey(2, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "2.ico") Then
                 pb2.Load(PF & "2.ico")
-                Using ico As Image = Image.FromFile(PF & "2.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb2.Image)
                     tb2.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -80,7 +81,7 @@ Public Class Main
         If GetKey(3, "Tooltip") <> "" Or GetKey(3, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "3.ico") Then
                 pb3.Load(PF & "3.ico")
-                Using ico As Image = Image.FromFile(PF & "3.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb3.Image)
                     tb3.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -94,7 +95,7 @@ Public Class Main
         If GetKey(4, "Tooltip") <> "" Or GetKey(4, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "4.ico") Then
                 pb4.Load(PF & "4.ico")
-                Using ico As Image = Image.FromFile(PF & "4.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb4.Image)
                     tb4.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -108,7 +109,7 @@ Public Class Main
         If GetKey(5, "Tooltip") <> "" Or GetKey(5, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "5.ico") Then
                 pb5.Load(PF & "5.ico")
-                Using ico As Image = Image.FromFile(PF & "5.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb5.Image)
                     tb5.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -122,7 +123,7 @@ Public Class Main
         If GetKey(6, "Tooltip") <> "" Or GetKey(6, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "6.ico") Then
                 pb6.Load(PF & "6.ico")
-                Using ico As Image = Image.FromFile(PF & "6.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb6.Image)
                     tb6.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -136,7 +137,7 @@ Public Class Main
         If GetKey(7, "Tooltip") <> "" Or GetKey(7, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "7.ico") Then
                 pb7.Load(PF & "7.ico")
-                Using ico As Image = Image.FromFile(PF & "7.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb7.Image)
                     tb7.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -150,7 +151,7 @@ Public Class Main
         If GetKey(8, "Tooltip") <> "" Or GetKey(8, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "8.ico") Then
                 pb8.Load(PF & "8.ico")
-                Using ico As Image = Image.FromFile(PF & "8.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb8.Image)
                     tb8.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -164,7 +165,7 @@ Public Class Main
         If GetKey(9, "Tooltip") <> "" Or GetKey(9, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "9.ico") Then
                 pb9.Load(PF & "9.ico")
-                Using ico As Image = Image.FromFile(PF & "9.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb9.Image)
                     tb9.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
@@ -178,7 +179,7 @@ Public Class Main
         If GetKey(10, "Tooltip") <> "" Or GetKey(10, "Action") <> "" Then
             If My.Computer.FileSystem.FileExists(PF & "10.ico") Then
                 pb10.Load(PF & "10.ico")
-                Using ico As Image = Image.FromFile(PF & "10.ico"), bmp As New Bitmap(ico)
+                Using bmp As New Bitmap(pb10.Image)
                     tb10.Icon = Icon.FromHandle(bmp.GetHicon())
                 End Using
             End If
